@@ -12,7 +12,6 @@ Partial Class frmConfigurationManager
         Me.rdoUser.Text = "User"
         Me.btnOK.Location = New System.Drawing.Point(20, 80)
         Me.btnOK.Text = "OK"
-        Me.AcceptButton = Me.btnOK
         Me.ClientSize = New System.Drawing.Size(200, 120)
         Me.Controls.Add(Me.rdoDesigner)
         Me.Controls.Add(Me.rdoUser)
