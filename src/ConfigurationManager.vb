@@ -27,8 +27,8 @@ Public Class ConfigurationManager
             Case 3
 
                 ' three arguments
-                argCommand = args.GetValue(1).ToString
-                argProduct = args.GetValue(2).ToString
+                argCommand = args(1)
+                argProduct = args(2)
 
                 ' set flags
                 blnShouldLaunch = False
